@@ -1,4 +1,4 @@
-<%@ Page Language="VB" AutoEventWireup="false" CodeFile="TreatmentSummary.aspx.vb" Inherits="EMR_TreatmentSummary" %>
+<%@ Page Language="VB" AutoEventWireup="false" CodeBehind="TreatmentSummary.aspx.vb" Inherits="EMR_TreatmentSummary" %>
 
     <link href="../css/emr/emr.css?v=9" rel='stylesheet' type='text/css'>
 
