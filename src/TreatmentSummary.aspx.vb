@@ -32,7 +32,7 @@ Public Class EMR_TreatmentSummary
             hdnShowHistory.Value = objDocsetDto.ShowHistoryinTS
             hdnShowIpnotes.Value = objDocsetDto.ShowIpNotesinTS
             hdnShowDS.Value = objDocsetDto.ShowDischargeSummaryinTS
-            RunScript("$('#divTools').hide();", True)
+            RunScript("$('#divTools').hide();", False)
 
             Dim objDis As DischargeSummaryBLL = New DischargeSummaryBLL()
             Dim dt As DataTable = New DataTable()
