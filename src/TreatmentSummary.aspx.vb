@@ -138,7 +138,7 @@ Public Class EMR_TreatmentSummary
 
                 strHTML = strHTML & "<td>" & Objdbfunction.GetDateString(dt.Rows(iVisits).Item("VISITDATE"), "dd/MM/yyyy") & " <input type='hidden' id='hdnVisitKey' value='" & dt.Rows(iVisits).Item("OPN_KEY") & "'/><input type='hidden' id='hdnVisitSlNo' value='" & dt.Rows(iVisits).Item("VisitSlNo") & "'/> </td>"
 
-                strHTML = strHTML & "<td>" & dt.Rows(iVisits).Item("SalutAlieas") & " " & dt.Rows(iVisits).Item("DOCTOR") & ", " & dt.Rows(iVisits).Item("Speciality") & "<input type='hidden' id='hdnDocCode' value='" & dt.Rows(iVisits).Item("DoCode") & "' >"
+                strHTML = strHTML & "<td>" & HttpUtility.HtmlEncode(dt.Rows(iVisits).Item("SalutAlieas") & " " & dt.Rows(iVisits).Item("DOCTOR") & ", " & dt.Rows(iVisits).Item("Speciality")) & "<input type='hidden' id='hdnDocCode' value='" & dt.Rows(iVisits).Item("DoCode") & "' >"
                 dtHideDataCon = objOp.CheckDoctorHideDataconfidential(dt.Rows(iVisits).Item("DoCode"))
                 If dtHideDataCon.Rows.Count > 0 Then
                     strHTML += "<input type='hidden' id='hdnDataHideCon' value='" & "Y" & "' >"
@@ -148,13 +148,13 @@ Public Class EMR_TreatmentSummary
                 If Request("OPIP") = "IP" Then
                     If dt2.Rows.Count > 1 Then
                         If Not IsDBNull(dt.Rows(iVisits).Item("MHC_DESC")) Then
-                            strHTML = strHTML & "<td title='Hospital/Clinic'>" & dt.Rows(iVisits).Item("MHC_DESC") & " <input type='hidden' id='hdnHoCode' value='" & dt.Rows(iVisits).Item("opc_mhcode") & "'/> </td>"
+                            strHTML = strHTML & "<td title='Hospital/Clinic'>" & HttpUtility.HtmlEncode(dt.Rows(iVisits).Item("MHC_DESC")) & " <input type='hidden' id='hdnHoCode' value='" & dt.Rows(iVisits).Item("opc_mhcode") & "'/> </td>"
                         End If
                     End If
                 Else
                     If dt2.Rows.Count > 1 Then
                         If Not IsDBNull(dt.Rows(iVisits).Item("MHC_DESC")) Then
-                            strHTML = strHTML & "<td title='Hospital/Clinic'>" & dt.Rows(iVisits).Item("MHC_DESC") & " <input type='hidden' id='hdnHoCode' value='" & dt.Rows(iVisits).Item("opc_mhcode") & "'/> </td>"
+                            strHTML = strHTML & "<td title='Hospital/Clinic'>" & HttpUtility.HtmlEncode(dt.Rows(iVisits).Item("MHC_DESC")) & " <input type='hidden' id='hdnHoCode' value='" & dt.Rows(iVisits).Item("opc_mhcode") & "'/> </td>"
                         End If
 
                     End If

@@ -40,6 +40,15 @@ Public Class VisitTests
     End Sub
 
     <Fact>
+    Public Sub NamesInTheVisitListAreWrittenAsText()
+        site.Given("INSERT INTO DOCTOR VALUES ('D1', 'Dr.', 'Anil Kumar', 'Ear, Nose & Throat', 'N'); INSERT INTO HOSPITAL VALUES ('H01', 'Mother & Child'), ('H02', 'Lakeside Clinic');" &
+            "INSERT INTO OPVISIT VALUES (1, 'P1', 'D1', 'H01', '2026-12-10', 1, 'N');")
+        Dim html As String = site.Page("pt_no=P1&DoCode=D1")
+        Assert.Contains("<td>Dr. Anil Kumar, Ear, Nose &amp; Throat<input", html)
+        Assert.Contains("<td title='Hospital/Clinic'>Mother &amp; Child <input", html)
+    End Sub
+
+    <Fact>
     Public Sub NoVisitsLeaveTheListEmpty()
         site.Given(TreatmentSummaryTests.Doctors)
         Dim html As String = site.Page("pt_no=P1&DoCode=D1")
