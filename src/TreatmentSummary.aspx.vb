@@ -53,15 +53,15 @@ Public Class EMR_TreatmentSummary
         Dim strHTML As String = ""
         Dim objhos As HospitalBLL = New HospitalBLL()
         Dim dt2 As DataTable = New DataTable()
-        Dim objdocbll As DoctorSettingsDto = New DoctorSettingsDto()
-        Dim objsettibbll As SettingsBLL = New SettingsBLL()
+        Dim objDocsetDto As DoctorSettingsDto = New DoctorSettingsDto()
+        Dim objsetbll As SettingsBLL = New SettingsBLL()
         Dim AppliedTo As String = "N"
         Dim dtHideDataCon As DataTable = New DataTable()
         Dim StrHideDC As String = "N"
         Try
 
-            objdocbll = objsettibbll.GetDoctorSettings(Request("DoCode"))
-            AppliedTo = objdocbll.UnhideVisitAndPres
+            objDocsetDto = objsetbll.GetDoctorSettings(Request("DoCode"))
+            AppliedTo = objDocsetDto.UnhideVisitAndPres
             dt = objOp.GetOpVisits(Request("pt_no"), Request("DoCode"), 0L, AppliedTo)
             dt2 = objhos.RetrieveAsDt()
             If dt.Rows.Count = 0 Then
@@ -69,8 +69,8 @@ Public Class EMR_TreatmentSummary
             End If
 
             spnDate.InnerText = Objdbfunction.GetDateString(dt.Rows(0).Item("VISITDATE"), "dd/MM/yyyy")
-            If objdocbll.DefaultDocLabel.Length > 0 Then
-                spnDocCaption.InnerText = objdocbll.DefaultDocLabel
+            If objDocsetDto.DefaultDocLabel.Length > 0 Then
+                spnDocCaption.InnerText = objDocsetDto.DefaultDocLabel
             Else
                 spnDocCaption.InnerText = "Dr:"
             End If
