@@ -193,9 +193,9 @@ Public Class EMR_TreatmentSummary
     Private Sub RunScript(ByVal Script As String, Optional ByVal addScriptTag As Boolean = False)
         If (addScriptTag = True) Then
             Script = "$(document).ready(function() {   " & Script & "});"
-            ScriptManager.RegisterClientScriptBlock(DirectCast(Me, Page), Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
+            ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
         Else
-            ScriptManager.RegisterClientScriptBlock(DirectCast(Me, Page), Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
+            ScriptManager.RegisterClientScriptBlock(Me, Me.GetType(), DateTime.Now.ToString("yyyyMMddHHmmss") & Rnd(1500), Script, True)
         End If
 
     End Sub
