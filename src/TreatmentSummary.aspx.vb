@@ -141,7 +141,7 @@ Public Class EMR_TreatmentSummary
                 strHTML = strHTML & "<td>" & HttpUtility.HtmlEncode(dt.Rows(iVisits).Item("SalutAlieas") & " " & dt.Rows(iVisits).Item("DOCTOR") & ", " & dt.Rows(iVisits).Item("Speciality")) & "<input type='hidden' id='hdnDocCode' value='" & dt.Rows(iVisits).Item("DoCode") & "' >"
                 dtHideDataCon = objOp.CheckDoctorHideDataconfidential(dt.Rows(iVisits).Item("DoCode"))
                 If dtHideDataCon.Rows.Count > 0 Then
-                    strHTML += "<input type='hidden' id='hdnDataHideCon' value='" & "Y" & "' >"
+                    strHTML += "<input type='hidden' id='hdnDataHideCon' value='Y' >"
                 End If
                 strHTML += "</td>"
 
